@@ -1,0 +1,24 @@
+Public Class frm_country_store_front
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        Dim url As String
+        Dim data_raw As String
+
+        url = tbx_url.Text
+        data_raw = GetItuneReviewData(url, "143441")
+
+        lbl_count.Text = lst_data.Items.Count
+
+    End Sub
+
+    Private Sub btn_save_Click(sender As System.Object, e As System.EventArgs) Handles btn_save.Click
+        Dim xml_file As String
+
+        ' lst_data is saved as StoreFront.xml in the folder App_Path returns.
+        xml_file = App_Path() & "\StoreFront.xml"
+
+        Listview2XML(lst_data, xml_file)
+
+
+    End Sub
+End Class
