@@ -435,6 +435,34 @@ Public Class clsExtract
 
     End Function
 
+    ''' <summary>
+    ''' Fills the eight review slots, in the column order of InitReviewTable, from one review's
+    ''' chunk of a comment page. The version is read for apps (kind 11) only.
+    ''' </summary>
+    Public Function ExtractReview(MyReview As String, ByRef a_review() As String, country_name As String, media_kind As Integer) As Boolean
+        Dim title, rating, by, version, review_date, content As String
+        title = "" : rating = "" : by = "" : version = "" : review_date = "" : content = ""
+
+        ExtractHTML(MyReview, "review-id=", """", """", "", "", a_review(0), 0)
+        ExtractHTML(MyReview, "customerReviewTitle", ">", "<", "", "", title, 0)
+        ExtractHTML(MyReview, "class=""rating""", "aria-label=", """", """", "", rating, 0)
+        ExtractHTML(MyReview, "class=""reviewer""", ">", "<", "", "", by, 0)
+        If media_kind = 11 Then
+            ExtractHTML(MyReview, "class=""version""", ">", "Version ", "<", "", version, 0)
+        End If
+        ExtractHTML(MyReview, "class=""date""", ">", "<", "", "", review_date, 0)
+        ExtractHTML(MyReview, "class=""content""", ">", "</p>", "", "", content, 0)
+
+        a_review(1) = country_name
+        a_review(2) = version
+        a_review(3) = Html2Text(by)
+        a_review(4) = review_date
+        a_review(5) = rating
+        a_review(6) = Html2Text(title)
+        a_review(7) = Html2Text(content)
+        Return True
+    End Function
+
     Public Function ExtractSummary(MyReview As String, ByRef a_summary() As String, country_code As String) As Boolean
         Dim cnt As Integer
 

@@ -49,7 +49,7 @@ Public Class frm_review_config
             l_s_interim_code = answer(n)
             For c = 0 To lst_country.Items.Count - 1
                 l_s_tmp = lst_country.Items(c).Text
-                code = obj_StoreFront.GetCode(l_s_tmp).country_code()
+                code = obj_StoreFront.GetCode(l_s_tmp).country_code
                 If (l_s_interim_code = code) Then
                     lst_country.Items(c).Checked() = True
                     Exit For
@@ -126,7 +126,7 @@ Public Class frm_review_config
         For l_i_Number = 0 To lst_country.CheckedIndices.Count - 1
             l_i_index = lst_country.CheckedIndices(l_i_Number)
             country = lst_country.Items(l_i_index).Text
-            l_s_tmp = obj_StoreFront.GetCode(country).country_code()
+            l_s_tmp = obj_StoreFront.GetCode(country).country_code
 
             If code = "" Then
                 code = l_s_tmp

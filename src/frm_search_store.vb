@@ -599,7 +599,7 @@ Public Class frm_search_store
 
                 End If
             Else
-                If col_img > 0 Then
+                If col_img >= 0 Then
                     grid_search.Columns.Remove("img")
                 End If
             End If

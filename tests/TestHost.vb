@@ -1,0 +1,80 @@
+Imports System.Net
+Imports System.Reflection
+
+''' <summary>
+''' Starts the stand-in store for all tests, points the program's web requests at it, and runs the
+''' program's own start-up handler so the shared values are set as at a real start.
+''' </summary>
+<SetUpFixture>
+Public Class TestHost
+    Public Const Port As Integer = 8766
+    Private Shared store As Process
+
+    <OneTimeSetUp>
+    Public Sub StartProgram()
+        Dim server As String = IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "stubs", "StoreServer", "bin", "StoreServer.exe")
+        store = Process.Start(New ProcessStartInfo("mono", """" & server & """ " & Port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", Port)
+        For attempt As Integer = 1 To 50
+            If Not Util.GetItuneReviewData("http://www.updates.example/download/x/Newversion.xml", "").StartsWith("Error") Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Dim startup As MethodInfo = GetType(Global.iTuneCommentReader.My.MyApplication).GetMethod("MyApplication_Startup", BindingFlags.NonPublic Or BindingFlags.Instance)
+        startup.Invoke(Global.iTuneCommentReader.My.MyProject.Application, New Object() {Nothing, Nothing})
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub StopStore()
+        store.Kill()
+    End Sub
+
+    ''' <summary>
+    ''' Calls a form's private event handler, as the control's event would.
+    ''' </summary>
+    Public Shared Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {target, If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>
+    ''' Shows the main form as the program does, after a fresh read of the stored settings.
+    ''' </summary>
+    Public Shared Function ShowMainForm() As frm_search_store
+        Dim f As New frm_search_store
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+End Class
+
+''' <summary>
+''' Answers the modal windows a test opens: a message box is recorded and closed, any other window
+''' goes to the handler, which fills it in and closes it.
+''' </summary>
+Public Class DialogWatcher
+    Implements IDisposable
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Seen As New List(Of Form)
+    Private ReadOnly handler As Action(Of Form)
+    Private WithEvents timer As New Timer With {.Interval = 150, .Enabled = True}
+
+    Public Sub New(Optional handler As Action(Of Form) = Nothing)
+        Me.handler = handler
+    End Sub
+
+    Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse Seen.Contains(f) Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.Close()
+            ElseIf handler IsNot Nothing Then
+                Seen.Add(f)
+                handler(f)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Dispose()
+    End Sub
+End Class
