@@ -199,7 +199,7 @@ Module Util
         If html = "" Then Return ""
         Dim plain As String = System.Text.RegularExpressions.Regex.Replace(html, "<br\s*/?>|</p>", vbCrLf, System.Text.RegularExpressions.RegexOptions.IgnoreCase)
         plain = System.Text.RegularExpressions.Regex.Replace(plain, "<[^>]*>", "")
-        Return Trim(WebUtility.HtmlDecode(plain))
+        Return WebUtility.HtmlDecode(plain).Trim()
     End Function
 
     Public Function ResizeImage(ByVal image As Image, ByVal size As Size, ByVal preserve_aspect As Boolean) As Image

@@ -170,10 +170,10 @@ Public Class frm_search_store
         Dim s_width As String = ""
 
         ' Kind is compared with the number 11. Only that kind shows the Version column at width
-        ' 80; every other kind hides it with width 0.
+        ' 80; every other kind narrows it to its minimum width.
         If kind = 11 Then
             ' Each entry reads "width:header:type", and only the width is applied. The Review ID
-            ' column is always hidden at width 0.
+            ' column is always narrowed to its minimum by width 0.
             s_width = "0:Review ID:String,50:Country:String,50:Version:String,80:By:String,80:Date:String,80:Rating:String,100:Title:String,1000:Content:String"
         Else
             s_width = "0:Review ID:String,50:Country:String,0:Version:String,80:By:String,80:Date:String,80:Rating:String,100:Title:String,1000:Content:String"
@@ -189,8 +189,9 @@ Public Class frm_search_store
             Dim header As String = aryProperty(1)
             Dim col_kind As String = aryProperty(2)
             ' Entry i sets column i by position. grid_review must have at least these 8 columns in
-            ' this order, or the index throws.
-            grid_review.Columns(i).Width = width
+            ' this order, or the index throws. A width under the column's minimum is raised to it,
+            ' as Windows' grid does, since Mono's grid throws instead.
+            grid_review.Columns(i).Width = Math.Max(width, grid_review.Columns(i).MinimumWidth)
         Next
 
         Return True

@@ -2,6 +2,7 @@
 Public Class StartTests
     <Test>
     Public Sub Start_ShowsTitleExploreTreeMediaAndSettings()
+        obj_config.ResetSetting()
         Dim f As frm_search_store = TestHost.ShowMainForm()
         Assert.AreEqual("iTuneCommentReader Version 1.0.0.0[Free Version: able to view last 40 comments at a time]", f.Text)
         Assert.AreEqual({"iPhone Apps", "iPad Apps", "Music", "Books"}, f.tv_explore.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())

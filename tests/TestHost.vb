@@ -48,16 +48,16 @@ End Class
 
 ''' <summary>
 ''' Answers the modal windows a test opens: a message box is recorded and closed, any other window
-''' goes to the handler, which fills it in and closes it.
+''' goes to the handler at each tick until the handler returns True.
 ''' </summary>
 Public Class DialogWatcher
     Implements IDisposable
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Seen As New List(Of Form)
-    Private ReadOnly handler As Action(Of Form)
+    Private ReadOnly handler As Func(Of Form, Boolean)
     Private WithEvents timer As New Timer With {.Interval = 150, .Enabled = True}
 
-    Public Sub New(Optional handler As Action(Of Form) = Nothing)
+    Public Sub New(Optional handler As Func(Of Form, Boolean) = Nothing)
         Me.handler = handler
     End Sub
 
@@ -67,9 +67,8 @@ Public Class DialogWatcher
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.Close()
-            ElseIf handler IsNot Nothing Then
+            ElseIf handler IsNot Nothing AndAlso handler(f) Then
                 Seen.Add(f)
-                handler(f)
             End If
         Next
     End Sub

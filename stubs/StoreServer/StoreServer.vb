@@ -102,7 +102,7 @@ Module StoreServer
     End Sub
 
     Private Function Html(text As String) As String
-        Return WebUtility.HtmlEncode(text)
+        Return text.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace("""", "&quot;")
     End Function
 
     ''' <summary>
@@ -233,7 +233,7 @@ Module StoreServer
     Private Function Picture(key As String, width As Integer, height As Integer) As Byte()
         Dim item() As String = Lines("item").FirstOrDefault(Function(r) r(I_ID) = key)
         Dim label As String = If(item Is Nothing, key, item(I_NAME).Substring(0, 1))
-        Dim hash As Integer = key.Aggregate(17, Function(h, c) (h * 31 + AscW(c)) And &HFFFFFF)
+        Dim hash As Integer = key.GetHashCode()
         Using bmp As New Drawing.Bitmap(Math.Min(width, 512), Math.Min(height, 512))
             Using g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
                 g.Clear(Drawing.Color.FromArgb(255, hash And &HFF, (hash >> 8) And &HFF, (hash >> 16) And &HFF))
