@@ -9,6 +9,7 @@ Public Class ReadTests
         obj_config.number_of_review = "Last 10"
         obj_config.Sort_By = "Most Recent"
         obj_config.country_of_review = "USA"
+        obj_config.StoreFrontCountry = "United States"
         obj_extract._status = New ListView
         obj_extract.media = "iPhone Apps"
     End Sub

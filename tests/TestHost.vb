@@ -53,27 +53,41 @@ End Class
 Public Class DialogWatcher
     Implements IDisposable
     Public ReadOnly Messages As New List(Of String)
-    Public ReadOnly Seen As New List(Of Form)
+    Private ReadOnly seen As New List(Of Form)
     Private ReadOnly handler As Func(Of Form, Boolean)
+    ' Message boxes have a timer of their own, so that one opened by the handler is answered
+    ' while the handler's tick waits for it.
+    Private WithEvents message_timer As New Timer With {.Interval = 150, .Enabled = True}
     Private WithEvents timer As New Timer With {.Interval = 150, .Enabled = True}
+    Private busy As Boolean
 
     Public Sub New(Optional handler As Func(Of Form, Boolean) = Nothing)
         Me.handler = handler
     End Sub
 
-    Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Modal OrElse Seen.Contains(f) Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                f.Close()
-            ElseIf handler IsNot Nothing AndAlso handler(f) Then
-                Seen.Add(f)
-            End If
+    Private Function OpenDialogs() As List(Of Form)
+        Return Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso Not seen.Contains(f)).ToList()
+    End Function
+
+    Private Sub message_timer_Tick(sender As Object, e As EventArgs) Handles message_timer.Tick
+        For Each f As Form In OpenDialogs().Where(Function(d) d.GetType().Name = "MessageBoxForm")
+            Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+            seen.Add(f)
+            f.Close()
         Next
+    End Sub
+
+    Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
+        If busy OrElse handler Is Nothing Then Exit Sub
+        busy = True
+        For Each f As Form In OpenDialogs().Where(Function(d) d.GetType().Name <> "MessageBoxForm")
+            If handler(f) Then seen.Add(f)
+        Next
+        busy = False
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         timer.Dispose()
+        message_timer.Dispose()
     End Sub
 End Class

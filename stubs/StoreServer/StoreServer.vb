@@ -47,6 +47,7 @@ Module StoreServer
         Dim url As Uri = If(Uri.IsWellFormedUriString(request.RawUrl, UriKind.Absolute), New Uri(request.RawUrl), request.Url)
         Dim query As Dictionary(Of String, String) = ParseQuery(url.Query)
         Dim path As String = url.AbsolutePath
+        Dim store() As String = StoreCountry(request.Headers("X-Apple-Store-Front"))
         Console.WriteLine(request.HttpMethod & " " & url.ToString())
 
         Dim picture_match As Match = Regex.Match(path, "/([^/]+)/(\d+)x(\d+)\.png$")
@@ -65,12 +66,12 @@ Module StoreServer
             End If
         ElseIf path.EndsWith("/wa/search") Then
             Dim term As String = QueryValue(query, "term").ToLowerInvariant()
-            SendHtml(context, ItemList(Lines("item").Where(Function(r) r(I_ENTITY) = QueryValue(query, "entity") AndAlso r(I_NAME).ToLowerInvariant().Contains(term))))
+            SendHtml(context, ItemList(Lines("item").Where(Function(r) r(I_ENTITY) = QueryValue(query, "entity") AndAlso r(I_NAME).ToLowerInvariant().Contains(term)), store))
         ElseIf path.EndsWith("/wa/viewGenre") Then
             Dim genres = Lines("genre").Where(Function(g) g(1) = QueryValue(query, "id") AndAlso g(2) = QueryValue(query, "entity")).Select(Function(g) g(3)).ToList()
-            SendHtml(context, ItemList(Lines("item").Where(Function(r) r(I_ENTITY) = QueryValue(query, "entity") AndAlso genres.Contains(r(I_GENRE)))))
+            SendHtml(context, ItemList(Lines("item").Where(Function(r) r(I_ENTITY) = QueryValue(query, "entity") AndAlso genres.Contains(r(I_GENRE))), store))
         ElseIf path.EndsWith("/wa/customerReviews") Then
-            SendHtml(context, ReviewPage(QueryValue(query, "id"), StoreCountry(request.Headers("X-Apple-Store-Front")), CInt(Val(QueryValue(query, "page"))), CInt(Val(QueryValue(query, "sort")))))
+            SendHtml(context, ReviewPage(QueryValue(query, "id"), store, CInt(Val(QueryValue(query, "page"))), CInt(Val(QueryValue(query, "sort")))))
         ElseIf item_page.Success AndAlso Lines("item").Any(Function(r) r(I_ID) = item_page.Groups(1).Value) Then
             SendHtml(context, ItemPage(Lines("item").First(Function(r) r(I_ID) = item_page.Groups(1).Value)))
         Else
@@ -114,9 +115,12 @@ Module StoreServer
         Return Lines("country").FirstOrDefault(Function(c) c(2) = id)
     End Function
 
-    Private Function ItemUrl(item() As String) As String
+    ''' <summary>
+    ''' The item's page in the store's country; the United States' for a store without data.
+    ''' </summary>
+    Private Function ItemUrl(item() As String, store() As String) As String
         Dim kind As String = If(item(I_ENTITY) = "album", "album", If(item(I_ENTITY) = "ebook", "book", "app"))
-        Return "http://itunes.apple.com/us/" & kind & "/" & item(I_NAME).ToLowerInvariant().Replace(" ", "-") & "/id" & item(I_ID)
+        Return "http://itunes.apple.com/" & If(store Is Nothing, "us", store(3)) & "/" & kind & "/" & item(I_NAME).ToLowerInvariant().Replace(" ", "-") & "/id" & item(I_ID)
     End Function
 
     Private Function ImageUrl(item() As String, size As Integer) As String
@@ -126,12 +130,12 @@ Module StoreServer
     ''' <summary>
     ''' A search or browse page: one lockup a item.
     ''' </summary>
-    Private Function ItemList(items As IEnumerable(Of String())) As String
+    Private Function ItemList(items As IEnumerable(Of String()), store() As String) As String
         Dim page As New StringBuilder("<html><body><div class=""search-results"">" & vbLf)
         For Each item() As String In items
             page.Append("<div class=""lockup"" adam-id=""" & item(I_ID) & """>")
             page.Append("<img src=""" & ImageUrl(item, 100) & """ src-hi=""" & ImageUrl(item, 175) & """/>")
-            page.Append("<a class=""name"" href=""" & ItemUrl(item) & """>" & Html(item(I_NAME)) & "</a>")
+            page.Append("<a class=""name"" href=""" & ItemUrl(item, store) & """>" & Html(item(I_NAME)) & "</a>")
             page.Append("<span class=""artist"">" & Html(item(I_ARTIST)) & "</span><span class=""genre"">" & Html(item(I_GENRE)) & "</span>")
             page.Append("<span class=""date"">" & item(I_DATE) & "</span><span class=""released"">" & item(I_DATE) & "</span>")
             page.Append("<span class=""price"">" & Html(item(I_PRICE)) & "</span><span class=""hd-price"">" & Html(item(I_HD_PRICE)) & "</span></div>" & vbLf)
@@ -169,8 +173,8 @@ Module StoreServer
 
         If reviews.Count > 0 Then
             page.Append("<div class=""rating-summary"">" & vbLf)
-            page.Append(Histogram(country(3), current))
-            page.Append(Histogram(country(4), reviews))
+            page.Append(Histogram(country(4), current))
+            page.Append(Histogram(country(5), reviews))
             page.Append("<div class=""customer-reviews""><a class=""active"">Current Version (" & current.Count & ")</a> <a>All Versions (" & reviews.Count & ")</a></div>" & vbLf)
             page.Append("</div>" & vbLf)
         End If
