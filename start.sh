@@ -7,6 +7,8 @@ port=${STORE_PORT:-8765}
 for project in src stubs/StoreServer stubs/notepad stubs/StubSetup; do
   dotnet build "$project" -nologo -v q >/dev/null
 done
+# Mono finds notepad.exe on PATH only when it is marked executable.
+chmod +x stubs/notepad/bin/notepad.exe
 (cd stubs/StoreServer/bin && exec mono StoreServer.exe "$port" >/dev/null) &
 store=$!
 trap 'kill $store 2>/dev/null' EXIT

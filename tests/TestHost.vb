@@ -36,6 +36,26 @@ Public Class TestHost
     End Sub
 
     ''' <summary>
+    ''' Types the file name into Mono's file dialog and presses Save.
+    ''' </summary>
+    Public Shared Sub AnswerFileDialog(dialog As Form, file_name As String)
+        Dim controls As List(Of Control) = dialog.Controls.Cast(Of Control).ToList()
+        controls.OfType(Of ComboBox).First(Function(c) Not c.Text.Contains("files")).Text = file_name
+        controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Waits up to five seconds for a file that another process writes.
+    ''' </summary>
+    Public Shared Function WaitForFile(file_name As String) As String
+        For attempt As Integer = 1 To 50
+            If IO.File.Exists(file_name) Then Return IO.File.ReadAllText(file_name)
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
     ''' Shows the main form as the program does, after a fresh read of the stored settings.
     ''' </summary>
     Public Shared Function ShowMainForm() As frm_search_store
@@ -53,7 +73,7 @@ End Class
 Public Class DialogWatcher
     Implements IDisposable
     Public ReadOnly Messages As New List(Of String)
-    Private ReadOnly seen As New List(Of Form)
+    Public ReadOnly Seen As New List(Of Form)
     Private ReadOnly handler As Func(Of Form, Boolean)
     ' Message boxes have a timer of their own, so that one opened by the handler is answered
     ' while the handler's tick waits for it.

@@ -6,7 +6,9 @@ cd "$(dirname "$0")/.."
 for project in stubs/StoreServer stubs/notepad stubs/StubSetup tests; do
   dotnet build "$project" -nologo -v q
 done
+# Mono finds notepad.exe on PATH only when it is marked executable.
+chmod +x stubs/notepad/bin/notepad.exe
 runner="$HOME/.nuget/packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe"
 test_home=$(mktemp -d)
-HOME="$test_home" MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1200x24" \
+HOME="$test_home" MONO_IOMAP=all PATH="$PWD/stubs/notepad/bin:$PATH" xvfb-run -a -s "-screen 0 1600x1200x24" \
   mono "$runner" tests/bin/iTuneCommentReader.Tests.dll --result=tests/TestResult.xml "$@"
