@@ -29,10 +29,7 @@ Public Class ReadTests
     <Test>
     Public Sub Read_FillsDetailSummaryAndInformation()
         obj_config.country_of_review = "USA,JPN,FRA"
-        Dim f As frm_search_store = TestHost.ShowMainForm()
-        f.chk_display_icon.Checked = False
-        f.tbx_keyword.Text = "astro"
-        TestHost.Raise(f, "btn_search_Click")
+        Dim f As frm_search_store = TestHost.ShowSearchedForm("astro", False)
         TestHost.Raise(f, "btn_read_review_Click")
 
         Dim detail As DataTable = CType(f.grid_review.DataSource, DataTable)
@@ -95,10 +92,7 @@ Public Class ReadTests
     <Test>
     Public Sub Read_Cancel_StopsAndKeepsTheRowsRead()
         obj_config.country_of_review = "USA,JPN,FRA"
-        Dim f As frm_search_store = TestHost.ShowMainForm()
-        f.chk_display_icon.Checked = False
-        f.tbx_keyword.Text = "astro"
-        TestHost.Raise(f, "btn_search_Click")
+        Dim f As frm_search_store = TestHost.ShowSearchedForm("astro", False)
         Using watcher As New DialogWatcher(Function(d)
                                                Dim status As frm_extract_status = CType(d, frm_extract_status)
                                                If Not status.lst_status.Items.Cast(Of ListViewItem).Any(Function(i) i.Text.Contains("Reading United States")) Then Return False

@@ -14,10 +14,7 @@ Public Class SaveTranslateTests
         obj_config.ResetSetting()
         folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
-        f = TestHost.ShowMainForm()
-        f.chk_display_icon.Checked = True
-        f.tbx_keyword.Text = "astro"
-        TestHost.Raise(f, "btn_search_Click")
+        f = TestHost.ShowSearchedForm("astro", True)
     End Sub
 
     <TearDown>

@@ -18,10 +18,6 @@ Public Class SettingsTests
         obj_config.ResetSetting()
     End Sub
 
-    Private Function Stored(name As String) As String
-        Return GetSetting(GB_app_name, "Config", name, "")
-    End Function
-
     <Test>
     Public Sub StoreCountry_PickedCountryChangesLabelFlagSettingAndSearches()
         Dim shown As String = ""
@@ -37,7 +33,7 @@ Public Class SettingsTests
         End Using
         Assert.AreEqual("Country of Store:3United States", shown)
         Assert.AreEqual("Japan", f.ts_storefront.Text)
-        Assert.AreEqual("Japan", Stored("StoreFrontCountry"))
+        Assert.AreEqual("Japan", TestHost.StoredSetting("StoreFrontCountry"))
         Assert.IsNotNull(f.pict_flag.Image)
 
         f.chk_display_icon.Checked = False
@@ -81,7 +77,7 @@ Public Class SettingsTests
         End Using
         Assert.AreEqual({"United States", "35 countrys checked.", "0 countrys checked.", "True", "1 country checked.", "3 countrys checked."}, counts.ToArray())
         Assert.AreEqual("USA,FRA,JPN", f.tbx_country_of_review.Text)
-        Assert.AreEqual("USA,FRA,JPN", Stored("Country_of_Review"))
+        Assert.AreEqual("USA,FRA,JPN", TestHost.StoredSetting("Country_of_Review"))
     End Sub
 
     <Test>
@@ -92,7 +88,7 @@ Public Class SettingsTests
         f = TestHost.ShowMainForm()
         Assert.AreEqual("Most Critical", f.cmb_sort_by.Text)
         Assert.AreEqual(3, obj_config.Sort_By_Int)
-        Assert.AreEqual("Last 10", Stored("Number_of_Review"))
+        Assert.AreEqual("Last 10", TestHost.StoredSetting("Number_of_Review"))
     End Sub
 
     <Test>
@@ -102,10 +98,10 @@ Public Class SettingsTests
             TestHost.Raise(f, "Label1_DoubleClick")
             Assert.AreEqual({"resetting done."}, watcher.Messages.ToArray())
         End Using
-        Assert.AreEqual("", Stored("Country_of_Review"))
-        Assert.AreEqual("", Stored("Sort_By"))
+        Assert.AreEqual("", TestHost.StoredSetting("Country_of_Review"))
+        Assert.AreEqual("", TestHost.StoredSetting("Sort_By"))
         Assert.AreEqual("USA", obj_config.country_of_review)
-        Assert.AreEqual("USA", Stored("Country_of_Review"))
+        Assert.AreEqual("USA", TestHost.StoredSetting("Country_of_Review"))
         Assert.AreEqual("Most Recent", obj_config.Sort_By)
         Assert.AreEqual("United States", obj_config.StoreFrontCountry)
     End Sub
@@ -159,16 +155,12 @@ Public Class SettingsRulesTests
         obj_config.ResetSetting()
     End Sub
 
-    Private Function Stored(name As String) As String
-        Return GetSetting(GB_app_name, "Config", name, "")
-    End Function
-
     <Test>
     Public Sub Config_DefaultsAreWrittenOnFirstRead()
-        Assert.AreEqual("", Stored("Number_of_Review"))
+        Assert.AreEqual("", TestHost.StoredSetting("Number_of_Review"))
         Assert.AreEqual("Last 10", obj_config.number_of_review)
-        Assert.AreEqual("Last 10", Stored("Number_of_Review"))
-        Assert.AreEqual("", Stored("Country_of_Review"))
+        Assert.AreEqual("Last 10", TestHost.StoredSetting("Number_of_Review"))
+        Assert.AreEqual("", TestHost.StoredSetting("Country_of_Review"))
         Assert.AreEqual("USA", obj_config.country_of_review)
     End Sub
 

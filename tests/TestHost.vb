@@ -56,6 +56,24 @@ Public Class TestHost
     End Function
 
     ''' <summary>
+    ''' The main form after a search of iPhone Apps for the keyword, through its Search button.
+    ''' </summary>
+    Public Shared Function ShowSearchedForm(keyword As String, show_icons As Boolean) As frm_search_store
+        Dim f As frm_search_store = ShowMainForm()
+        f.chk_display_icon.Checked = show_icons
+        f.tbx_keyword.Text = keyword
+        Raise(f, "btn_search_Click")
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' A value of the program's stored settings, "" when none is stored.
+    ''' </summary>
+    Public Shared Function StoredSetting(name As String) As String
+        Return GetSetting(GB_app_name, "Config", name, "")
+    End Function
+
+    ''' <summary>
     ''' Shows the main form as the program does, after a fresh read of the stored settings.
     ''' </summary>
     Public Shared Function ShowMainForm() As frm_search_store
