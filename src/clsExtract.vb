@@ -209,6 +209,9 @@ Public Class clsExtract
             If page_to_query = 0 Then page_to_query = 1000
 
             Dim cnt_country As Integer = country.Length
+            ' A cancel left over from an earlier reading is cleared so this one does not start
+            ' cancelled.
+            GB_cancel = False
             For pages = 0 To cnt_country - 1
                 ' mycnt counts the reviews kept for this country across all its pages and is
                 ' compared with mytotal in CollectReview.
@@ -224,8 +227,8 @@ Public Class clsExtract
                 For page As Integer = 1 To page_to_query
 
 
-                    ' The flag is cleared before returning so the next run is not cancelled at
-                    ' once. Rows read so far stay in the tables.
+                    ' A cancel during this reading stops it before the next page. Rows read so
+                    ' far stay in the tables.
                     If GB_cancel Then
                         GB_cancel = False
                         Return True
@@ -234,8 +237,8 @@ Public Class clsExtract
 
                     DelayRandom(1000)
                     If Not obj_Registration.IsRegistered() Then
-                        ' This is checked only before each page, so an unregistered run can end
-                        ' with more than 40 review rows.
+                        ' This is checked before each page and, in CollectReview, before each row,
+                        ' so an unregistered run keeps at most 40 review rows.
                         If _table.Rows.Count >= 40 Then
                             Return True
                         End If
@@ -332,6 +335,7 @@ Public Class clsExtract
                             Return False
                         End If
                     End If
+                    If Not obj_Registration.IsRegistered() AndAlso _table.Rows.Count >= 40 Then Return False
                     a_review(i) = tmp(0)
                     AddReview(tmp)
                 End If

@@ -66,10 +66,11 @@ Public Class ReadTests
     <Test>
     Public Sub Read_KeepsTheChosenNumberPerCountry_AndAtMost40RowsUnregistered()
         Assert.AreEqual(10, Read("1001").Rows.Count, "USA holds 12 comments")
-        obj_config.country_of_review = "USA,JPN,FRA,DEU,GBR,ESP"
+        obj_config.country_of_review = "ESP,USA,JPN,FRA,DEU,GBR"
         Dim table As DataTable = Read("1001")
-        Assert.AreEqual(40, table.Rows.Count)
-        Assert.IsFalse(Values(table, "Country").Contains("Spain"))
+        Assert.AreEqual(40, table.Rows.Count, "Spain holds 3, so Germany's page stops at 7")
+        Assert.AreEqual(7, Values(table, "Country").Count(Function(c) c = "Germany"))
+        Assert.IsFalse(Values(table, "Country").Contains("United Kingdom"))
     End Sub
 
     <Test>
@@ -87,6 +88,12 @@ Public Class ReadTests
         Dim table As DataTable = Read("3001")
         Assert.AreEqual(1, table.Rows.Count)
         Assert.AreEqual("", table.Rows(0)("Version"))
+    End Sub
+
+    <Test>
+    Public Sub Read_CancelLeftFromBefore_DoesNotEmptyTheNextReading()
+        GB_cancel = True
+        Assert.AreEqual(10, Read("1001").Rows.Count)
     End Sub
 
     <Test>
