@@ -335,7 +335,7 @@ Public Class clsExtract
                             Return False
                         End If
                     End If
-                    If Not obj_Registration.IsRegistered() AndAlso _table.Rows.Count >= 40 Then Return False
+                    If _table.Rows.Count >= 40 AndAlso Not obj_Registration.IsRegistered() Then Return False
                     a_review(i) = tmp(0)
                     AddReview(tmp)
                 End If
