@@ -23,15 +23,15 @@ Public Class UpdateTests
     <Test>
     Public Sub Update_Yes_DownloadsAndStartsTheSetup()
         Dim setup_log As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "StubSetup.log")
+        Dim setup_file As String = Path.GetTempPath() & "iTuneCommentReaderSetup.exe"
         File.Delete(setup_log)
         Using watcher As New DialogWatcher(Function(d)
                                                If TypeOf d Is frm_udate_version_message Then CType(d, frm_udate_version_message).btn_yes.PerformClick()
                                                Return True
                                            End Function)
             Assert.IsTrue(obj_updateversion.CheckForUpdate(True))
-            Assert.IsInstanceOf(Of frm_download)(watcher.Seen(1))
         End Using
-        StringAssert.Contains("setup ran", TestHost.WaitForFile(setup_log))
+        StringAssert.Contains("setup ran from " & setup_file, TestHost.WaitForFile(setup_log))
     End Sub
 
     <Test>
