@@ -98,18 +98,18 @@ Public Class ReadTests
 
     <Test>
     Public Sub Read_Cancel_StopsAndKeepsTheRowsRead()
-        obj_config.country_of_review = "USA,JPN,FRA"
+        obj_config.country_of_review = "USA,JPN,FRA,DEU"
         Dim f As frm_search_store = TestHost.ShowSearchedForm("astro", False)
         Using watcher As New DialogWatcher(Function(d)
                                                Dim status As frm_extract_status = CType(d, frm_extract_status)
-                                               If Not status.lst_status.Items.Cast(Of ListViewItem).Any(Function(i) i.Text.Contains("Reading United States")) Then Return False
+                                               If Not status.lst_status.Items.Cast(Of ListViewItem).Any(Function(i) i.Text.Contains("Waiting")) Then Return False
                                                status.btn_cancel.PerformClick()
                                                Return True
                                            End Function)
             TestHost.Raise(f, "btn_read_review_Click")
         End Using
         Dim rows As Integer = CType(f.grid_review.DataSource, DataTable).Rows.Count
-        Assert.That(rows >= 10 AndAlso rows < 30, "rows read: " & rows)
+        Assert.That(rows >= 10 AndAlso rows < 40, "rows read: " & rows)
         Assert.IsFalse(GB_cancel, "the next reading is not cancelled")
         f.Close()
     End Sub
