@@ -99,7 +99,7 @@ Public Class clsDownloadStoreFront
             ErrorLog("Error in :" & System.Reflection.MethodBase.GetCurrentMethod.Name & vbNewLine & ex.Message)
         End Try
     End Sub
-    Private Sub CountryExtract(ByVal myline As String, ByRef myvalue() As String)
+    Friend Sub CountryExtract(ByVal myline As String, ByRef myvalue() As String)
         '<div link-type="16" info="us Title Store Page" storefront="143441-1,5" style="display:none;" src-swap-high-dpi="http://a2.mzstatic.com/r10/Features/43/0a/92/dj.waiqitwxs.160x160-75.jpg" src-swap="http://a1.mzstatic.com/r10/Features/43/0a/92/dj.waiqitwxs.53x53-50.jpg"/>
         '    <a href="http://www.apple.com/itunes/affiliates/" class="floated-more-link">
         '    United States</a>

@@ -202,8 +202,8 @@ Public Class clsExtract
 
             mytotal = Val(Replace(number_of_review, "Last", ""))
             ' The page count assumes ten reviews per page, so "Last 100" gives Val 100 and 10
-            ' pages. CInt rounds half to even, so both 25 and 15 give 2 pages.
-            page_to_query = CInt(mytotal / 10)
+            ' pages. A part page counts as a page, so 25 gives 3 pages.
+            page_to_query = CInt(Math.Ceiling(mytotal / 10))
             ' A zero target, as when the setting holds no number, reads up to 1000 pages, and the
             ' count limit in CollectReview is then off.
             If page_to_query = 0 Then page_to_query = 1000
@@ -420,7 +420,7 @@ Public Class clsExtract
                     tag_current = "Durchschnittliche Bewertung für die aktuelle Version"
                     tag_all = "Durchschnittliche Bewertung für alle Versionen"
                 Case "PRT"
-                    tag_current = "Classificação média      da versão actual"
+                    tag_current = "Classificação média da versão actual"
                     tag_all = "Classificação média de todas as versões"
                 Case "BRA"
                     tag_current = "Avaliação média para a versão atual"

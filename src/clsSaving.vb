@@ -7,8 +7,8 @@ Imports System.Xml
 
 Public Class clsSaving
     ''' <summary>
-    ''' Returns the chosen file name, or "" if the dialog is cancelled or an exception reaches this
-    ''' method. "," and "xml" pick their filters; ";", "|" and vbTab write text.
+    ''' Returns the chosen file name, or "" if the dialog is cancelled, the format has no writer or
+    ''' an exception reaches this method. "," and "xml" pick their filters; ";", "|" and vbTab write text.
     ''' </summary>
     Public Function Save(mygrid As DataGridView, delimited As String) As String
         Save = ""
@@ -32,17 +32,21 @@ Public Class clsSaving
                 Dim sFileName As String = mysaveFileDialog.FileName
 
                 Save = sFileName
-                ' DBGridView2File opens the file in append mode, so an existing file is deleted
-                ' first; otherwise rows would follow its old content.
-                If System.IO.File.Exists(sFileName) = True Then
-                    System.IO.File.Delete(sFileName)
-                End If
 
                 Select Case delimited
                     Case ",", ";", "|", vbTab
+                        ' DBGridView2File opens the file in append mode, so an existing file is
+                        ' deleted first; otherwise rows would follow its old content.
+                        If System.IO.File.Exists(sFileName) = True Then
+                            System.IO.File.Delete(sFileName)
+                        End If
                         DBGridView2File(mygrid, sFileName, delimited)
                     Case "xml"
                         DBGridView2XML(mygrid, sFileName)
+                    Case Else
+                        ' No writer exists for other formats, such as "xls": the file is left
+                        ' as it is and nothing counts as saved.
+                        Return ""
                 End Select
             End If
         Catch ex As Exception
@@ -89,7 +93,7 @@ Public Class clsSaving
     ''' from Column.Name rather than HeaderText.
     ''' </summary>
     Private Sub DBGridView2XML(mygrid As DataGridView, filename As String)
-        Dim myXML As XmlTextWriter
+        Dim myXML As XmlTextWriter = Nothing
         Dim myCaption As String
 
         Try
@@ -143,8 +147,11 @@ Public Class clsSaving
 
 
         Catch ex As Exception
-            ' The error is logged, not rethrown, so Save still returns the file name.
+            ' The writer is closed so the file is not left locked, and the error is rethrown, so
+            ' Save returns "" for the unfinished file.
             ErrorLog("Error in :" & Reflection.MethodBase.GetCurrentMethod.Name & vbNewLine & ex.Message)
+            If myXML IsNot Nothing Then myXML.Close()
+            Throw
         End Try
     End Sub
 

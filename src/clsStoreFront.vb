@@ -56,7 +56,8 @@ Public Class clsStoreFront
         For i = 0 To a_storeFront.Length - 1
             flag_url = a_storeFront(i).image_low
             local_file = local_folder & "\" & a_storeFront(i).country_code & ".png"
-            My.Computer.Network.DownloadFile(flag_url, local_file)
+            ' The last argument overwrites a flag left by an earlier download.
+            My.Computer.Network.DownloadFile(flag_url, local_file, "", "", False, 100000, True)
         Next
 
     End Sub
@@ -162,7 +163,11 @@ Public Class clsStoreFront
             Dim wc As WebClient = New WebClient
             Dim bmp As Bitmap = New Bitmap(New MemoryStream(wc.DownloadData(url)))
             Dim newSize As Size = New Size(32, 32)
-            Return Util.ResizeImage(bmp, newSize, True)
+            ' Only the resized copy is kept, so the download and the original are released.
+            Dim flag As Image = Util.ResizeImage(bmp, newSize, True)
+            bmp.Dispose()
+            wc.Dispose()
+            Return flag
         Catch ex As Exception
             Util.ErrorLog("Error in :" & System.Reflection.MethodBase.GetCurrentMethod.Name & vbCrLf & ex.Message)
         End Try

@@ -80,8 +80,9 @@ Public Class clsUpdateVersion
         Dim temp_file, temp_setup_file, url_line As String
 
         Dim my_fixing, my_version_num, my_version_release_date As String
-        temp_file = IO.Path.GetTempFileName()
-        temp_setup_file = IO.Path.GetTempFileName()
+        ' Names only: GetTempFileName would leave two empty files behind at every check.
+        temp_file = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        temp_setup_file = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         fixing = ""
         Try
 
@@ -102,7 +103,8 @@ Public Class clsUpdateVersion
                 Return False
             End If
 
-            If my_version_num > General.GB_version_only Then
+            ' Compared part by part as numbers, so 1.0.10.0 is newer than 1.0.9.0.
+            If New Version(my_version_num) > New Version(General.GB_version_only) Then
 
                 Dim frm_message As New frm_udate_version_message
                 frm_message.initMessage(my_version_num, my_version_release_date, my_fixing)

@@ -6,6 +6,14 @@ Public Class frm_country_store_front
 
         url = tbx_url.Text
         data_raw = GetItuneReviewData(url, "143441")
+        ' One row a country, its values in the order CountryExtract gives them.
+        Dim reader As New clsDownloadStoreFront
+        lst_data.Items.Clear()
+        For Each row_html As String In Split(Replace(data_raw, "<div info=", Chr(0) & "<div info="), Chr(0)).Skip(1)
+            Dim myvalue(7) As String
+            reader.CountryExtract(row_html, myvalue)
+            lst_data.Items.Add(New ListViewItem(myvalue))
+        Next
 
         lbl_count.Text = lst_data.Items.Count
 

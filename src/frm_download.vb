@@ -50,45 +50,50 @@ Public Class frm_download
 
 
     ''' <summary>
-    ''' Runs on the UI thread and only returns True, so request or file errors leave as exceptions
-    ''' to Timer1_Tick.
+    ''' Runs on the UI thread. A request or file error is logged and gives False, which
+    ''' Timer1_Tick reports as a failed download.
     ''' </summary>
     Private Function DownloadFileHTTP() As Boolean
 
         Dim TotalBytes As Double = 0.0
         Dim DonwloadedBytes As Double = 0.0
 
-        Dim myRequest As HttpWebRequest
-        myRequest = DirectCast(WebRequest.Create(mvar_url), HttpWebRequest)
+        Try
+            Dim myRequest As HttpWebRequest
+            myRequest = DirectCast(WebRequest.Create(mvar_url), HttpWebRequest)
 
-        Using response As HttpWebResponse = DirectCast(myRequest.GetResponse(), HttpWebResponse)
-            ' ContentLength is taken as the expected total and is the divisor for the percent
-            ' shown.
-            DonwloadedBytes = response.ContentLength
-            Using responseStream As Stream = response.GetResponseStream()
-                Using fs As New FileStream(mvar_filename, FileMode.Create)
-                    ' VB array bounds are inclusive, so this buffer holds 1025 bytes and each Read
-                    ' asks for up to 1025.
-                    Dim buffer(1024) As Byte
-                    Dim bytesRead As Int32 = 0
+            Using response As HttpWebResponse = DirectCast(myRequest.GetResponse(), HttpWebResponse)
+                ' ContentLength is taken as the expected total and is the divisor for the percent
+                ' shown; without one (-1) no percent is shown.
+                DonwloadedBytes = response.ContentLength
+                Using responseStream As Stream = response.GetResponseStream()
+                    Using fs As New FileStream(mvar_filename, FileMode.Create)
+                        ' VB array bounds are inclusive, so this buffer holds 1025 bytes and each Read
+                        ' asks for up to 1025.
+                        Dim buffer(1024) As Byte
+                        Dim bytesRead As Int32 = 0
 
-                    ' The last Read returns 0; that pass writes nothing and repeats the final
-                    ' status before the loop ends.
-                    Do
-                        bytesRead = responseStream.Read(buffer, 0, buffer.Length)
-                        TotalBytes += bytesRead
-                        fs.Write(buffer, 0, bytesRead)
-                        ShowStatus(TotalBytes & " bytes ", TotalBytes / DonwloadedBytes)
-                    Loop While bytesRead <> 0
+                        ' The last Read returns 0; that pass writes nothing and repeats the final
+                        ' status before the loop ends.
+                        Do
+                            bytesRead = responseStream.Read(buffer, 0, buffer.Length)
+                            TotalBytes += bytesRead
+                            fs.Write(buffer, 0, bytesRead)
+                            ShowStatus(TotalBytes & " bytes ", If(DonwloadedBytes > 0, TotalBytes / DonwloadedBytes, -1))
+                        Loop While bytesRead <> 0
+                        responseStream.Close()
+                        fs.Flush()
+                        fs.Close()
+                    End Using
                     responseStream.Close()
-                    fs.Flush()
-                    fs.Close()
                 End Using
-                responseStream.Close()
-            End Using
-            response.Close()
+                response.Close()
 
-        End Using
+            End Using
+        Catch ex As Exception
+            ErrorLog("Error in :" & System.Reflection.MethodBase.GetCurrentMethod.Name & vbCrLf & ex.Message)
+            Return False
+        End Try
 
         ShowStatus("Ready", -1)
 
@@ -104,12 +109,13 @@ Public Class frm_download
     End Sub
     ''' <summary>
     ''' percent_progress is a fraction that "0.00%" multiplies by 100, so 512000 of 1024000 bytes
-    ''' gives 0.5, shown as 50.00%. DoEvents lets the label repaint during the blocking download.
+    ''' gives 0.5, shown as 50.00%; a negative one shows no percent. DoEvents lets the label
+    ''' repaint during the blocking download.
     ''' </summary>
     Public Sub ShowStatus(StatusText As String, Optional percent_progress As Double = -1)
 
         Try
-            lbl_status.Text = (StatusText + "(" + Format(percent_progress, "0.00%") + ")")
+            lbl_status.Text = StatusText + If(percent_progress < 0, "", "(" + Format(percent_progress, "0.00%") + ")")
             lbl_status.Refresh()
             doEvents()
 

@@ -19,9 +19,9 @@ Public Class frm_search_store
     Private Function SearchByMedia(ByVal keyword As String, ByVal media As String, ByVal b_clear_list As Boolean) As Boolean
         Try
             Dim mystringsearch As String = obj_media.GetMedia(media).SearchUrl
-            ' The media's search URL template carries a [keyword] placeholder, and the keyword
-            ' goes in exactly as typed.
-            mystringsearch = Replace(mystringsearch, "[keyword]", keyword)
+            ' The media's search URL template carries a [keyword] placeholder. The keyword is
+            ' escaped, so &, # and spaces stay part of the term.
+            mystringsearch = Replace(mystringsearch, "[keyword]", Uri.EscapeDataString(keyword))
             Dim myStoreFront As clsStoreFront.StrucStoreFront
 
             ' ts_storefront.Tag holds the store country set in Loading and in
@@ -230,8 +230,9 @@ Public Class frm_search_store
             End If
 
         Catch ex As Exception
-            ' Any failure, including one from ReviewGridColWidth or GetAppInfo, just resets the
-            ' cursor and returns False without logging.
+            ' Any failure, including one from ReviewGridColWidth or GetAppInfo, is logged, resets
+            ' the cursor and returns False.
+            ErrorLog("Error in :" & System.Reflection.MethodBase.GetCurrentMethod().Name & vbCrLf & ex.Message)
             Me.Cursor = Cursors.Default
             Return False
         End Try

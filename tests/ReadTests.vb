@@ -79,6 +79,10 @@ Public Class ReadTests
         Read("1001")
         Dim row() As String = obj_extract.GetSummaryTable.Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray()
         Assert.AreEqual({"1001", "Japan", "JPN", "5", "11", "11 ", "4 stars", "5 ", "3.5 stars", "11 ", "0", "2", "1", "1", "1", "0", "3", "3", "2", "2", "1"}, row)
+        obj_config.country_of_review = "PRT"
+        Read("1001")
+        row = obj_extract.GetSummaryTable.Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray()
+        Assert.AreEqual({"1", "1", "0", "0", "0"}, row.Skip(11).Take(5).ToArray(), "Portugal's current-version stars")
     End Sub
 
     <Test>
