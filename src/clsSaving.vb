@@ -8,7 +8,8 @@ Imports System.Xml
 Public Class clsSaving
     ''' <summary>
     ''' Returns the chosen file name, or "" if the dialog is cancelled, the format has no writer or
-    ''' an exception reaches this method. "," and "xml" pick their filters; ";", "|" and vbTab write text.
+    ''' an exception reaches this method. "," and "xml" pick their filters; ";", "|" and vbTab
+    ''' write text.
     ''' </summary>
     Public Function Save(mygrid As DataGridView, delimited As String) As String
         Save = ""

@@ -68,8 +68,8 @@ Public Class frm_download
                 DonwloadedBytes = response.ContentLength
                 Using responseStream As Stream = response.GetResponseStream()
                     Using fs As New FileStream(mvar_filename, FileMode.Create)
-                        ' VB array bounds are inclusive, so this buffer holds 1025 bytes and each Read
-                        ' asks for up to 1025.
+                        ' VB array bounds are inclusive, so this buffer holds 1025 bytes and each
+                        ' Read asks for up to 1025.
                         Dim buffer(1024) As Byte
                         Dim bytesRead As Int32 = 0
 
