@@ -100,7 +100,7 @@ Public Class frm_download
         Return True
 
     End Function
-    Private Sub frm_status_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_download_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 

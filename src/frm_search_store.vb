@@ -25,8 +25,8 @@ Public Class frm_search_store
             Dim myStoreFront As clsStoreFront.StrucStoreFront
 
             ' ts_storefront.Tag holds the store country set in Loading and in
-            ' lnk_store_LinkClicked. Every search and explore reads the store front from it, not
-            ' from the label text.
+            ' ts_storefront_LinkClicked. Every search and explore reads the store front from it,
+            ' not from the label text.
             myStoreFront = obj_StoreFront.GetCode(ts_storefront.Tag)
             Dim html As String = GetItuneReviewData(mystringsearch, myStoreFront.store_front)
             CollectiTuneData(html, grid_search, media, b_clear_list)
@@ -409,7 +409,7 @@ Public Class frm_search_store
 
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grid_summary.CellContentClick
+    Private Sub grid_summary_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grid_summary.CellContentClick
 
     End Sub
 
@@ -516,7 +516,7 @@ Public Class frm_search_store
     Private Sub grid_search_DoubleClick(sender As Object, e As System.EventArgs) Handles grid_search.DoubleClick
 
     End Sub
-    Private Sub lnk_store_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ts_storefront.LinkClicked
+    Private Sub ts_storefront_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ts_storefront.LinkClicked
         Dim country_of_storeFront As String = obj_config.StoreFrontCountry
         Dim f As New frm_country
         f.CountryOfStoreFront = country_of_storeFront
@@ -796,7 +796,7 @@ Public Class frm_search_store
 
     End Sub
 
-    Private Sub Button2_Click_1(sender As System.Object, e As System.EventArgs) Handles btn_save_list_to_csv.Click
+    Private Sub btn_save_list_to_csv_Click(sender As System.Object, e As System.EventArgs) Handles btn_save_list_to_csv.Click
         SaveNow(grid_search)
 
     End Sub

@@ -56,7 +56,7 @@ Public Class frm_translate
     End Sub
 
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_translate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Bing loads with the form; its DocumentCompleted starts timer_bing to fill in the text.
         bing.Navigate("http://www.bing.com/translator")

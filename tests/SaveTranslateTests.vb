@@ -47,7 +47,7 @@ Public Class SaveTranslateTests
     Public Sub Save_ListAsCommaText_WritesTheGridAndOpensItInNotepad()
         Dim file_name As String = Path.Combine(folder, "list.csv")
         Using watcher As DialogWatcher = SaveAs("comma", True, file_name)
-            TestHost.Raise(f, "Button2_Click_1")
+            TestHost.Raise(f, "btn_save_list_to_csv_Click")
         End Using
         Dim lines() As String = File.ReadAllLines(file_name, Text.Encoding.Unicode)
         Assert.AreEqual(2, lines.Length)
@@ -60,7 +60,7 @@ Public Class SaveTranslateTests
     Public Sub Save_ListAsXml_NamesElementsFromColumnsAndEscapesUrls()
         Dim file_name As String = Path.Combine(folder, "list.xml")
         Using watcher As DialogWatcher = SaveAs("xml", False, file_name)
-            TestHost.Raise(f, "Button2_Click_1")
+            TestHost.Raise(f, "btn_save_list_to_csv_Click")
         End Using
         Dim row As Xml.XmlNode = LoadXml(file_name).SelectSingleNode("/Main/Rowdata")
         Assert.AreEqual("ID,Media,Item,Name,Genre,Date,Price,ImageURL,MediaURL,ImageURLHi", String.Join(",", row.ChildNodes.Cast(Of Xml.XmlNode).Select(Function(n) n.Name)))
@@ -103,7 +103,7 @@ Public Class SaveTranslateTests
     <Test>
     Public Sub Save_CancelOrEmptyGrid_WritesNothing()
         Using watcher As DialogWatcher = SaveAs("", False, "")
-            TestHost.Raise(f, "Button2_Click_1")
+            TestHost.Raise(f, "btn_save_list_to_csv_Click")
         End Using
         Using watcher As DialogWatcher = SaveAs("comma", False, "")
             TestHost.Raise(f, "Button3_Click_2")

@@ -29,7 +29,7 @@ Public Class SettingsTests
                                                dialog.btn_select.PerformClick()
                                                Return True
                                            End Function)
-            TestHost.Raise(f, "lnk_store_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+            TestHost.Raise(f, "ts_storefront_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
         End Using
         Assert.AreEqual("Country of Store:3United States", shown)
         Assert.AreEqual("Japan", f.ts_storefront.Text)
@@ -45,7 +45,7 @@ Public Class SettingsTests
                                                CType(d, frm_country).btn_cancel.PerformClick()
                                                Return True
                                            End Function)
-            TestHost.Raise(f, "lnk_store_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+            TestHost.Raise(f, "ts_storefront_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
         End Using
         Assert.AreEqual("Japan", f.ts_storefront.Text)
     End Sub
