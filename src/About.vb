@@ -2,7 +2,7 @@ Imports System.Reflection
 
 Public Class About
 
-    Private Sub GetHardwareID()
+    Private Sub ShowLicenseKey()
         tbx_license_key.Text = Util.obj_Registration.SerialNumber
     End Sub
 
@@ -35,7 +35,7 @@ Public Class About
             Me.Label1.Visible = True
         End If
 
-        Me.GetHardwareID()
+        Me.ShowLicenseKey()
 
 
     End Sub

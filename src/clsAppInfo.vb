@@ -37,14 +37,14 @@ Public Class clsAppInfo
             If description <> "" Then description = "<p" & description & "</p>"
             If whats_new <> "" Then whats_new = "<p" & whats_new & "</p>"
 
-            Dim myid As String
-            myid = ""
+            Dim rating_string As String
+            rating_string = ""
             Dim i As Integer
             Dim rating_all_string As String = ""
-            i = InStr(myid, ",")
+            i = InStr(rating_string, ",")
             If i > 0 Then
-                rating = Mid(myid, 1, i - 1)
-                rate_count = Mid(myid, i + 1, 100)
+                rating = Mid(rating_string, 1, i - 1)
+                rate_count = Mid(rating_string, i + 1, 100)
             Else
                 rating = ""
                 rate_count = ""

@@ -197,7 +197,7 @@ Public Class clsExtract
 
             Dim country() As String = Split(obj_config.country_of_review, ",")
             Dim mycnt, mytotal As Integer
-            Dim pages, page_to_query As Integer
+            Dim country_index, page_to_query As Integer
             Dim isOK As Boolean
 
             mytotal = Val(Replace(number_of_review, "Last", ""))
@@ -212,13 +212,12 @@ Public Class clsExtract
             ' A cancel left over from an earlier reading is cleared so this one does not start
             ' cancelled.
             GB_cancel = False
-            For pages = 0 To cnt_country - 1
+            For country_index = 0 To cnt_country - 1
                 ' mycnt counts the reviews kept for this country across all its pages and is
                 ' compared with mytotal in CollectReview.
                 mycnt = 0
-                ' Each code in country_of_review is mapped to its store front; the loop variable
-                ' pages is the country index.
-                Dim myStoreFront As clsStoreFront.StrucStoreFront = obj_StoreFront.GetCodeByCountryCode(country(pages))
+                ' Each code in country_of_review is mapped to its store front.
+                Dim myStoreFront As clsStoreFront.StrucStoreFront = obj_StoreFront.GetCodeByCountryCode(country(country_index))
                 grand_total += mycnt
                 Dim isFirst As Boolean
 
@@ -255,7 +254,7 @@ Public Class clsExtract
                     tmp(2) = myStoreFront.country_code
 
                     isOK = CollectReview(_app_id, myStoreFront.store_front, myStoreFront.country_code, myStoreFront.country_name, sort, page, mytotal, mycnt, tmp, True, False, True)
-                    Status("Reading " & myStoreFront.country_name & "(" & pages + 1 & "/" & cnt_country & "), comment count:" & mycnt)
+                    Status("Reading " & myStoreFront.country_name & "(" & country_index + 1 & "/" & cnt_country & "), comment count:" & mycnt)
                     ' Only the first page's array becomes the summary row, and it is added even
                     ' when CollectReview failed. If that page had no review marker, slots 3 to 20
                     ' stay empty.

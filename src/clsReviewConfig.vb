@@ -182,15 +182,15 @@ Public Class clsReviewConfig
 
             For myCpt = 0 To mylist.CheckedIndices.Count - 1
                 Dim myindice = mylist.CheckedIndices(myCpt)
-                Dim myCoutnry = CStr(mylist.Items(myindice).Tag)
+                Dim myCountryName = CStr(mylist.Items(myindice).Tag)
 
-                Dim myMedia = obj_StoreFront.GetCode(myCoutnry)
-                Dim mycountry = myMedia.country_code
+                Dim myStoreFront = obj_StoreFront.GetCode(myCountryName)
+                Dim myCountryCode = myStoreFront.country_code
 
                 If myCode = "" Then
-                    myCode = mycountry
+                    myCode = myCountryCode
                 Else
-                    myCode = myCode & "," & mycountry
+                    myCode = myCode & "," & myCountryCode
                 End If
             Next
             Me.country_of_review = myCode

@@ -205,10 +205,10 @@ Public Class clsStoreFront
 
     End Sub
 
-    Function GetCodeByCountryCode(ByVal contry_code As String) As StrucStoreFront
+    Function GetCodeByCountryCode(ByVal country_code As String) As StrucStoreFront
 
         For i As Integer = 0 To Me.a_storeFront.Length - 1
-            If Me.a_storeFront(i).country_code = contry_code Then
+            If Me.a_storeFront(i).country_code = country_code Then
                 Return a_storeFront(i)
             End If
         Next
@@ -217,10 +217,10 @@ Public Class clsStoreFront
 
     End Function
 
-    Function GetCode(ByVal contry_name As String) As StrucStoreFront
+    Function GetCode(ByVal country_name As String) As StrucStoreFront
 
         For i As Integer = 0 To Me.a_storeFront.Length - 1
-            If Me.a_storeFront(i).country_name = contry_name Then
+            If Me.a_storeFront(i).country_name = country_name Then
                 Return a_storeFront(i)
             End If
         Next

@@ -116,7 +116,7 @@ Public Class clsUpdateVersion
 
                 Dim update_url As String
                 Dim frm_download_setup As frm_download
-                Dim setup_version As String
+                Dim setup_file As String
 
                 ' new version
                 update_url = "http://www.updates.example/download/" &
@@ -125,13 +125,13 @@ Public Class clsUpdateVersion
 
 
                 frm_download_setup = New frm_download
-                setup_version = IO.Path.GetTempPath() & "iTuneCommentReaderSetup.exe"
-                If File.Exists(setup_version) = True Then
-                    File.Delete(setup_version)
+                setup_file = IO.Path.GetTempPath() & "iTuneCommentReaderSetup.exe"
+                If File.Exists(setup_file) = True Then
+                    File.Delete(setup_file)
                 End If
 
                 With frm_download_setup
-                    .filename = setup_version
+                    .filename = setup_file
                     .URL = update_url
                     .ShowDialog()
                 End With
@@ -141,7 +141,7 @@ Public Class clsUpdateVersion
                 End If
 
                 Dim processid As Integer
-                processid = Shell(setup_version, AppWinStyle.NormalFocus)
+                processid = Shell(setup_file, AppWinStyle.NormalFocus)
                 Application.Exit()
 
 

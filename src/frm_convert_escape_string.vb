@@ -18,12 +18,12 @@ Public Class frm_convert_escape_string
     End Sub
 
     Private Sub btn_go_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_go.Click
-        Dim raw_html, str_html, media As String
+        Dim raw_html, store_front, media As String
         Dim url As String
         url = tbx_url.Text
 
-        str_html = "143441-1,5"
-        raw_html = GetItuneReviewData(url, str_html)
+        store_front = "143441-1,5"
+        raw_html = GetItuneReviewData(url, store_front)
         media = tbx_media.Text
         tbx_html.Text = raw_html
 
@@ -46,7 +46,7 @@ Public Class frm_convert_escape_string
 
             For i = 1 To ArrView.Length - 1
                 Dim str As String = ArrView(i)
-                Dim item_name2 As String
+                Dim item_line As String
 
                 item_value = ""
                 ExtractHTML(str, "<h2", ">", "<", "", "", item_value, 0)
@@ -54,11 +54,11 @@ Public Class frm_convert_escape_string
                 ExtractHTML(str, "href=", Chr(34), Chr(34), "", "", item_url, 0)
                 item_url = Uri.UnescapeDataString(item_url)
 
-                item_name2 = "<item value=""[value]""  media = """ + media + """  url=""[url]"" />"
-                item_name2 = Replace(item_name2, "[value]", item_value)
-                item_name2 = Replace(item_name2, "[url]", item_url)
+                item_line = "<item value=""[value]""  media = """ + media + """  url=""[url]"" />"
+                item_line = Replace(item_line, "[value]", item_value)
+                item_line = Replace(item_line, "[url]", item_url)
                 ' Lines pile up across clicks, since tbx_data is never cleared.
-                tbx_data.Text = tbx_data.Text + item_name2 + vbCrLf
+                tbx_data.Text = tbx_data.Text + item_line + vbCrLf
             Next
 
         Catch ex As Exception

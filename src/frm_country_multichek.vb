@@ -71,12 +71,12 @@ Public Class frm_country_multichek
     ''' Only a count of 1 gives the singular, as in "1 country checked."; 0 or 3 use the plural.
     ''' </summary>
     Private Sub DisplayCount()
-        Dim reviewtoread As Integer = lst_country.CheckedIndices.Count
+        Dim checked_count As Integer = lst_country.CheckedIndices.Count
 
-        If reviewtoread = 1 Then
-            lbl_count.Text = reviewtoread & " country checked."
+        If checked_count = 1 Then
+            lbl_count.Text = checked_count & " country checked."
         Else
-            lbl_count.Text = reviewtoread & " countrys checked."
+            lbl_count.Text = checked_count & " countrys checked."
         End If
     End Sub
 

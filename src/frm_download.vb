@@ -55,8 +55,8 @@ Public Class frm_download
     ''' </summary>
     Private Function DownloadFileHTTP() As Boolean
 
-        Dim TotalBytes As Double = 0.0
-        Dim DonwloadedBytes As Double = 0.0
+        Dim DownloadedBytes As Double = 0.0
+        Dim ExpectedBytes As Double = 0.0
 
         Try
             Dim myRequest As HttpWebRequest
@@ -65,7 +65,7 @@ Public Class frm_download
             Using response As HttpWebResponse = DirectCast(myRequest.GetResponse(), HttpWebResponse)
                 ' ContentLength is taken as the expected total and is the divisor for the percent
                 ' shown; without one (-1) no percent is shown.
-                DonwloadedBytes = response.ContentLength
+                ExpectedBytes = response.ContentLength
                 Using responseStream As Stream = response.GetResponseStream()
                     Using fs As New FileStream(mvar_filename, FileMode.Create)
                         ' VB array bounds are inclusive, so this buffer holds 1025 bytes and each
@@ -77,9 +77,9 @@ Public Class frm_download
                         ' status before the loop ends.
                         Do
                             bytesRead = responseStream.Read(buffer, 0, buffer.Length)
-                            TotalBytes += bytesRead
+                            DownloadedBytes += bytesRead
                             fs.Write(buffer, 0, bytesRead)
-                            ShowStatus(TotalBytes & " bytes ", If(DonwloadedBytes > 0, TotalBytes / DonwloadedBytes, -1))
+                            ShowStatus(DownloadedBytes & " bytes ", If(ExpectedBytes > 0, DownloadedBytes / ExpectedBytes, -1))
                         Loop While bytesRead <> 0
                         responseStream.Close()
                         fs.Flush()

@@ -18,17 +18,17 @@ Public Class frm_search_store
     End Sub
     Private Function SearchByMedia(ByVal keyword As String, ByVal media As String, ByVal b_clear_list As Boolean) As Boolean
         Try
-            Dim mystringsearch As String = obj_media.GetMedia(media).SearchUrl
+            Dim search_url As String = obj_media.GetMedia(media).SearchUrl
             ' The media's search URL template carries a [keyword] placeholder. The keyword is
             ' escaped, so &, # and spaces stay part of the term.
-            mystringsearch = Replace(mystringsearch, "[keyword]", Uri.EscapeDataString(keyword))
+            search_url = Replace(search_url, "[keyword]", Uri.EscapeDataString(keyword))
             Dim myStoreFront As clsStoreFront.StrucStoreFront
 
             ' ts_storefront.Tag holds the store country set in Loading and in
             ' ts_storefront_LinkClicked. Every search and explore reads the store front from it,
             ' not from the label text.
             myStoreFront = obj_StoreFront.GetCode(ts_storefront.Tag)
-            Dim html As String = GetItuneReviewData(mystringsearch, myStoreFront.store_front)
+            Dim html As String = GetItuneReviewData(search_url, myStoreFront.store_front)
             CollectiTuneData(html, grid_search, media, b_clear_list)
         Catch ex As Exception
             ' Errors are logged and reported as False, so SearchNow can stop the loop over all
@@ -448,42 +448,41 @@ Public Class frm_search_store
 
         Dim media_url As String
         Dim Image_url As String
-        Dim Image_url_hd As String
+        Dim app_id As String
         Dim obj As New clsAppInfo  'Show video info
         Dim myrecord As Integer = grid_search.CurrentRow.Index
-        Dim col_imag_url As Integer = GetCol(grid_search, "Media URL")
-        Dim col_pic_Large As Integer = GetCol(grid_search, "Image URL")
+        Dim col_media_url As Integer = GetCol(grid_search, "Media URL")
+        Dim col_image_url As Integer = GetCol(grid_search, "Image URL")
 
         Dim col_app_id As Integer = GetCol(grid_search, "Media/AppID")
 
         Dim category As String = ""
         Dim str_version As String = ""
         Dim str_by As String = ""
-        Dim str_country As String = ""
+        Dim str_rating As String = ""
         Dim str_copyright As String = ""
-        Dim str_id As String = ""
-        Dim s_css As String = ""
+        Dim str_rate_count As String = ""
+        Dim str_rating_all As String = ""
         Dim str_requirement As String = ""
         Dim str_writeup As String = ""
         Dim str_size As String = ""
-        Dim srt_what_new As String = ""
-        Dim str_rating As String = ""
+        Dim str_what_new As String = ""
+        Dim str_rate_count_all As String = ""
 
 
         ' Only the Media URL column is checked. The Image URL and Media/AppID columns are assumed
         ' to exist.
-        If col_imag_url < 0 Then
+        If col_media_url < 0 Then
             MsgBox("URL column not found.")
             Exit Sub
         End If
 
-        media_url = grid_search.Item(col_imag_url, myrecord).Value
-        Image_url = grid_search.Item(col_pic_Large, myrecord).Value
-        ' Image_url_hd takes the Media/AppID value, and that value is what tbx_id shows.
-        Image_url_hd = grid_search.Item(col_app_id, myrecord).Value
+        media_url = grid_search.Item(col_media_url, myrecord).Value
+        Image_url = grid_search.Item(col_image_url, myrecord).Value
+        app_id = grid_search.Item(col_app_id, myrecord).Value
         ' Every field starts as an empty string, so a value the call does not fill shows blank
         ' instead of the previous item's text.
-        obj.CollectAppInfo(media_url, category, str_version, str_size, str_by, str_copyright, str_requirement, str_writeup, srt_what_new, str_country, str_id, s_css, str_rating)
+        obj.CollectAppInfo(media_url, category, str_version, str_size, str_by, str_copyright, str_requirement, str_writeup, str_what_new, str_rating, str_rate_count, str_rating_all, str_rate_count_all)
 
         tbx_media_url.Text = media_url
         tbx_category.Text = category
@@ -496,9 +495,9 @@ Public Class frm_search_store
         ' Only the description and what's-new text are converted from HTML. The other fields are
         ' shown as returned.
         tbx_description.Text = Html2Text(str_writeup)
-        tbx_what_new.Text = Html2Text(srt_what_new)
+        tbx_what_new.Text = Html2Text(str_what_new)
         tbx_image_url.Text = Image_url
-        tbx_id.Text = Image_url_hd
+        tbx_id.Text = app_id
 
 
         GetMediaImageHi()

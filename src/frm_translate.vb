@@ -48,9 +48,9 @@ Public Class frm_translate
     ''' these values.
     ''' </summary>
     Public Sub Init()
-        Dim tmp_from As String = obj_language.GetCode(_from_language)
-        Dim tmp_to As String = obj_language.GetCode(_to_language)
-        Dim url_str As String = obj_language.ConstructTranslateURL(_from_text, tmp_from, tmp_to)
+        Dim from_code As String = obj_language.GetCode(_from_language)
+        Dim to_code As String = obj_language.GetCode(_to_language)
+        Dim url_str As String = obj_language.ConstructTranslateURL(_from_text, from_code, to_code)
         web.Navigate(url_str)
         b_ok_to_auto_translate = True
     End Sub
