@@ -33,11 +33,11 @@ Public Class clsDownloadStoreFront
             writer.WriteStartElement("Table")
 
             'replace element
-            htmltext = Replace(htmltext, "class=""titled-container", Chr(0) & "class=""titled-container")
+            htmltext = Replace(htmltext, "class=""titled-container", vbNullChar & "class=""titled-container")
             Dim array_list() As String
-            ' Chr(0) is put before each container marker so that Split gives one block per
+            ' vbNullChar is put before each container marker so that Split gives one block per
             ' container. Block 0 holds the text before the first container.
-            array_list = Split(htmltext, Chr(0))
+            array_list = Split(htmltext, vbNullChar)
             Dim i As Integer
             For i = 0 To array_list.Length - 1
                 Dim block As String = array_list(i)
@@ -65,10 +65,10 @@ Public Class clsDownloadStoreFront
         CollectZone(html_text)
     End Sub
     Private Sub CollectCountryData(ByVal htmltext As String, ByVal zone As String, ByVal writer As Xml.XmlTextWriter)
-        htmltext = Replace(htmltext, "<div info=", Chr(0) & "<div info=")
+        htmltext = Replace(htmltext, "<div info=", vbNullChar & "<div info=")
 
         Dim array_list() As String
-        array_list = Split(htmltext, Chr(0))
+        array_list = Split(htmltext, vbNullChar)
         Try
 
             Dim i As Integer

@@ -6,8 +6,7 @@ Public Class clsExplore
     ''' Returns a new stream over the embedded Explore bytes on each call.
     ''' </summary>
     Private Function GetResourceExplore()
-        Dim stream As MemoryStream = New MemoryStream(My.Resources.Explore)
-        Return stream
+        Return New MemoryStream(My.Resources.Explore)
     End Function
     Public Sub LoadTreeViewFromXmlFile(ByVal trv As TreeView)
         Try

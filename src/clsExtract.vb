@@ -26,7 +26,7 @@ Public Class clsExtract
         duration = DateDiff(DateInterval.Second, start_time, Now())
         Dim str As String = duration & " secs:" & message
         row = New ListViewItem(str)
-        _status.Items.Add((row))
+        _status.Items.Add(row)
         _status.EnsureVisible(_status.Items.Count - 1)
         _status.Refresh()
 

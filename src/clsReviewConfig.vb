@@ -175,9 +175,6 @@ Public Class clsReviewConfig
     ''' </summary>
     Public Function SaveCountryOfReview(mylist As ListView) As Boolean
         Dim myCode As String = ""
-        Dim myTab As String = ""
-        Dim myODBC_Cov As String = ""
-        Dim myWHere As String = ""
         Try
 
             For myCpt = 0 To mylist.CheckedIndices.Count - 1

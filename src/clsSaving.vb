@@ -107,7 +107,6 @@ Public Class clsSaving
             myXML.WriteStartElement("Main")
             Dim myval As String
             For myCpt = 0 To mygrid.Rows.Count - 1
-                Dim myCol(mygrid.Columns.Count - 1) As String
                 myXML.WriteStartElement("Rowdata")
                 For myGridCpt = 0 To mygrid.Columns.Count - 1
                     myCaption = mygrid.Columns(myGridCpt).Name

@@ -137,7 +137,7 @@ Public Class clsStoreFront
 
     Private Sub Zone2Array()
 
-        Dim my_zone, temp_zone As String
+        Dim my_zone As String
         Dim c, i As Integer
         Dim tmp_zone As String
         my_zone = "" : c = 0

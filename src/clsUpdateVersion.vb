@@ -76,14 +76,9 @@ Public Class clsUpdateVersion
     End Function
     Public Function CheckForUpdate(Optional ByVal b_show_message As Boolean = True) As Boolean
 
-        Dim fixing As String
-        Dim temp_file, temp_setup_file, url_line As String
+        Dim url_line As String
 
         Dim my_fixing, my_version_num, my_version_release_date As String
-        ' Names only: GetTempFileName would leave two empty files behind at every check.
-        temp_file = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-        temp_setup_file = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-        fixing = ""
         Try
 
             If Not My.Computer.Network.IsAvailable Then
@@ -140,8 +135,7 @@ Public Class clsUpdateVersion
                     Return False
                 End If
 
-                Dim processid As Integer
-                processid = Shell(setup_file, AppWinStyle.NormalFocus)
+                Shell(setup_file, AppWinStyle.NormalFocus)
                 Application.Exit()
 
 

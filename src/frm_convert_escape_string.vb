@@ -5,12 +5,8 @@ Public Class frm_convert_escape_string
         ' An empty box leaves tbx_to holding the last result; whitespace-only input passes this
         ' check and escapes to an empty string.
         If tbx_from.Text = "" Then Exit Sub
-        Dim uMyString As String = Trim(tbx_from.Text)
-        Dim EscapestringUni As String
-
         ' Reserved characters are percent-encoded, e.g. "a b/c" becomes "a%20b%2Fc".
-        EscapestringUni = Uri.EscapeDataString(uMyString)
-        tbx_to.Text = EscapestringUni
+        tbx_to.Text = Uri.EscapeDataString(Trim(tbx_from.Text))
 
     End Sub
 
@@ -51,7 +47,7 @@ Public Class frm_convert_escape_string
                 item_value = ""
                 ExtractHTML(str, "<h2", ">", "<", "", "", item_value, 0)
 
-                ExtractHTML(str, "href=", Chr(34), Chr(34), "", "", item_url, 0)
+                ExtractHTML(str, "href=", """", """", "", "", item_url, 0)
                 item_url = Uri.UnescapeDataString(item_url)
 
                 item_line = "<item value=""[value]""  media = """ + media + """  url=""[url]"" />"

@@ -9,7 +9,7 @@ Public Class frm_country_store_front
         ' One row a country, its values in the order CountryExtract gives them.
         Dim reader As New clsDownloadStoreFront
         lst_data.Items.Clear()
-        For Each row_html As String In Split(Replace(data_raw, "<div info=", Chr(0) & "<div info="), Chr(0)).Skip(1)
+        For Each row_html As String In Split(Replace(data_raw, "<div info=", vbNullChar & "<div info="), vbNullChar).Skip(1)
             Dim myvalue(7) As String
             reader.CountryExtract(row_html, myvalue)
             lst_data.Items.Add(New ListViewItem(myvalue))

@@ -9,7 +9,7 @@ Public Class frm_saving
         ElseIf radio_semicolon.Checked Then
             GB_value = ";"
         ElseIf radio_tab.Checked Then
-            GB_value = Chr(9)
+            GB_value = vbTab
         ElseIf radio_xls.Checked Then
             GB_value = "xls"
         ElseIf radio_xml.Checked Then

@@ -56,8 +56,7 @@ Public Class frm_search_store
             Dim b_clear_list As Boolean = True
             ' A single chosen media replaces the list and returns straight away.
             If first_media <> "All" Then
-                Dim bstatus = SearchByMedia(keyword, first_media, True)
-                Return bstatus
+                Return SearchByMedia(keyword, first_media, True)
             End If
 
             ' Count - 2 leaves out the last item, so the "All" entry must stay last in cmb_media;
@@ -683,8 +682,7 @@ Public Class frm_search_store
     ''' read late-bound, so the sender must have a Text property.
     ''' </summary>
     Private Sub TranslateNow(ByVal sender As Object)
-        Dim str As String = ""
-        str = sender.Text
+        Dim str As String = sender.Text
 
         If str = "" Then
             Exit Sub

@@ -38,9 +38,7 @@ Public Class frm_translate
         ' Call only after web holds a page with result_box; GetElementById returns Nothing
         ' otherwise and OuterText then throws.
         Dim element As HtmlElement = web.Document.GetElementById("result_box")
-        Dim val1 As String = element.OuterText
-
-        Return val1
+        Return element.OuterText
     End Function
 
     ''' <summary>

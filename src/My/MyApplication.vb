@@ -10,7 +10,7 @@ Namespace My
             General.GB_continue = True
 
             General.GB_version = String.Format("Version {0}", My.Application.Info.Version.ToString)
-            General.GB_version_only = String.Format("{0}", My.Application.Info.Version.ToString)
+            General.GB_version_only = My.Application.Info.Version.ToString
             General.GB_app_name = My.Application.Info.Title
             ' Called last, after version and title are stored.
             General.ValidateLIcentype()
