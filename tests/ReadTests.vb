@@ -1,6 +1,6 @@
 ''' <summary>
-''' Job 4: reading an item's comments, country by country, with the summary and the item's
-''' information, and the rules the reading rests on.
+''' Reading an item's comments, country by country, with the summary and the item's information,
+''' and the rules the reading rests on.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class ReadTests

@@ -1,8 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Jobs 8, 9 and 10: saving a grid through frm_saving and clsSaving, translating a text, and
-''' viewing a page.
+''' Saving a grid through frm_saving and clsSaving, translating a text, and viewing a page.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class SaveTranslateTests

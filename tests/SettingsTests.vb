@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 5, 6, 7, 11, 12, 15 and 16: the settings and licence dialogs of the main window, and the
-''' rules of clsReviewConfig, clsStoreFront and clsRegistration behind them.
+''' The settings and licence dialogs of the main window, and the rules of clsReviewConfig,
+''' clsStoreFront and clsRegistration behind them.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class SettingsTests

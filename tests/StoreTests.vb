@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 2 and 3: search and explore fill the App/Media List from the stand-in store.
+''' Search and explore fill the App/Media List from the stand-in store.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class StoreTests

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Job 13: checking for updates against the stand-in update server.
+''' Checking for updates against the stand-in update server.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class UpdateTests
