@@ -353,13 +353,13 @@ Public Class clsExtract
         ratingss = ""
         ratings = ""
 
-        Dim tag_folder As String = App_Path() & "\tag.txt"
+        Dim tag_file As String = App_Path() & "\tag.txt"
         Try
             ExtractHTML(myhtml, "class=""ratings-histogram", "aria-label=", ">", "<", "", ratingss, 200)
             ExtractHTML(myhtml, "class=""ratings-histogram", "class=""ratings-histogram", "aria-label=", ">", "<", ratings, 0)
             ' Appends one line per call to tag.txt in the program folder, and any failure is
             ' ignored.
-            My.Computer.FileSystem.WriteAllText(tag_folder, country_code & "," & ratingss & "," & ratings & vbCrLf, True)
+            My.Computer.FileSystem.WriteAllText(tag_file, country_code & "," & ratingss & "," & ratings & vbCrLf, True)
 
         Catch ex As Exception
 

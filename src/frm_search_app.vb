@@ -109,8 +109,8 @@ Public Class frm_search_app
         ' The view link is read from the ninth column, so a result with fewer columns throws here.
         Dim viewlink As String = lst_search.Items.Item(indx).SubItems.Item(8).Text
 
-        Dim newb As New frm_browser
-        newb.Loading(viewlink, False)
-        newb.Show()
+        Dim browser As New frm_browser
+        browser.Loading(viewlink, False)
+        browser.Show()
     End Sub
 End Class
