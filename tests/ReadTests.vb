@@ -115,6 +115,19 @@ Public Class ReadTests
         Dim rows As Integer = CType(f.grid_review.DataSource, DataTable).Rows.Count
         Assert.That(rows >= 10 AndAlso rows < 40, "rows read: " & rows)
         Assert.IsFalse(GB_cancel, "the next reading is not cancelled")
+
+        ' A real key pressed on the dialog, with the pointer over its list, cancels as the button does.
+        Using watcher As New DialogWatcher(Function(d)
+                                               Dim status As frm_extract_status = CType(d, frm_extract_status)
+                                               If Not status.lst_status.Items.Cast(Of ListViewItem).Any(Function(i) i.Text.Contains("Waiting")) Then Return False
+                                               Dim at As Point = status.lst_status.PointToScreen(New Point(20, 20))
+                                               Process.Start("xdotool", "mousemove " & at.X & " " & at.Y & " key q").WaitForExit()
+                                               Return True
+                                           End Function)
+            TestHost.Raise(f, "btn_read_review_Click")
+        End Using
+        rows = CType(f.grid_review.DataSource, DataTable).Rows.Count
+        Assert.That(rows >= 10 AndAlso rows < 40, "rows read after a key: " & rows)
         f.Close()
     End Sub
 End Class
