@@ -100,33 +100,35 @@ Public Class ReadTests
         Assert.AreEqual(10, Read("1001").Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' Reads through the Read button and, once the progress dialog waits on the store, cancels it
+    ''' by the given action; gives the rows read.
+    ''' </summary>
+    Private Function ReadCancelledBy(f As frm_search_store, cancel As Action(Of frm_extract_status)) As Integer
+        Using watcher As New DialogWatcher(Function(d)
+                                               Dim status As frm_extract_status = CType(d, frm_extract_status)
+                                               If Not status.lst_status.Items.Cast(Of ListViewItem).Any(Function(i) i.Text.Contains("Waiting")) Then Return False
+                                               cancel(status)
+                                               Return True
+                                           End Function)
+            TestHost.Raise(f, "btn_read_review_Click")
+        End Using
+        Return CType(f.grid_review.DataSource, DataTable).Rows.Count
+    End Function
+
     <Test>
     Public Sub Read_Cancel_StopsAndKeepsTheRowsRead()
         obj_config.country_of_review = "USA,JPN,FRA,DEU"
         Dim f As frm_search_store = TestHost.ShowSearchedForm("astro", False)
-        Using watcher As New DialogWatcher(Function(d)
-                                               Dim status As frm_extract_status = CType(d, frm_extract_status)
-                                               If Not status.lst_status.Items.Cast(Of ListViewItem).Any(Function(i) i.Text.Contains("Waiting")) Then Return False
-                                               status.btn_cancel.PerformClick()
-                                               Return True
-                                           End Function)
-            TestHost.Raise(f, "btn_read_review_Click")
-        End Using
-        Dim rows As Integer = CType(f.grid_review.DataSource, DataTable).Rows.Count
+        Dim rows As Integer = ReadCancelledBy(f, Sub(status) status.btn_cancel.PerformClick())
         Assert.That(rows >= 10 AndAlso rows < 40, "rows read: " & rows)
         Assert.IsFalse(GB_cancel, "the next reading is not cancelled")
 
         ' A real key pressed on the dialog, with the pointer over its list, cancels as the button does.
-        Using watcher As New DialogWatcher(Function(d)
-                                               Dim status As frm_extract_status = CType(d, frm_extract_status)
-                                               If Not status.lst_status.Items.Cast(Of ListViewItem).Any(Function(i) i.Text.Contains("Waiting")) Then Return False
-                                               Dim at As Point = status.lst_status.PointToScreen(New Point(20, 20))
-                                               Process.Start("xdotool", "mousemove " & at.X & " " & at.Y & " key q").WaitForExit()
-                                               Return True
-                                           End Function)
-            TestHost.Raise(f, "btn_read_review_Click")
-        End Using
-        rows = CType(f.grid_review.DataSource, DataTable).Rows.Count
+        rows = ReadCancelledBy(f, Sub(status)
+                                      Dim at As Point = status.lst_status.PointToScreen(New Point(20, 20))
+                                      Process.Start("xdotool", "mousemove " & at.X & " " & at.Y & " key q").WaitForExit()
+                                  End Sub)
         Assert.That(rows >= 10 AndAlso rows < 40, "rows read after a key: " & rows)
         f.Close()
     End Sub
